@@ -1,4 +1,5 @@
 Module GlobalVariables
+    Public UserProfilesPath As String = Application.UserAppDataPath & "\" & "PubPasProfiles"
     ''' <summary>
     ''' Public module field, so any form can read or reassign this link.
     ''' </summary>

@@ -7,8 +7,6 @@ Partial Module Module1
     End Enum
 
     Public SelectedReleaseType As ReleaseType
-    Public CleanOutputSelected As Boolean = False
-    Public CurrentDateTime As Object = Date.Now.ToString("MM-dd-yy_hhmmss")
     Public CurDir As String = My.Application.Info.DirectoryPath
     Public CurrentVersion As String
     Public PublishFolder As String

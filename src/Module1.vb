@@ -1,4 +1,4 @@
-Module Module1
+Partial Module Module1
     Public sourcePath As String
     Public selectedPath As String
     Public startPath As String

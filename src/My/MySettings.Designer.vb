@@ -56,4 +56,14 @@ Namespace My
             End Set
         End Property
     End Class
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        Friend ReadOnly Property Settings() As Global.Publishing_Assistant.My.MySettings
+            Get
+                Return Global.Publishing_Assistant.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
