@@ -77,7 +77,7 @@ Module Ui
                        dialog.SelectedPath = target
                        Click(f, "OK")
                    ElseIf TypeOf dialog Is OpenFileDialog Then
-                       Controls(f).OfType(Of ComboBox).First().Text = target
+                       GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog).Text = target
                        Click(f, "Open")
                    Else
                        Return False
