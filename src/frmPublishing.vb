@@ -40,9 +40,9 @@ Public Class frmPublishing
         start_time = Microsoft.VisualBasic.Now
 
         PublishedFileCount = 0
-        ' Counts every file under selectedPath, including subfolders, before anything is
+        ' Counts every file under sourcePath, including subfolders, before anything is
         ' published. Directory.GetFiles throws if the folder does not exist.
-        lblFilesToPublish.Text = Directory.GetFiles(selectedPath, "*.*", SearchOption.AllDirectories).Count
+        lblFilesToPublish.Text = Directory.GetFiles(sourcePath, "*.*", SearchOption.AllDirectories).Count
 
         'Start the publishing process
         BackgroundWorker1.RunWorkerAsync()
@@ -304,9 +304,8 @@ ErrorHandler:
         'Show final label text
         stop_time = Microsoft.VisualBasic.Now
         elapsed_time = stop_time.Subtract(start_time)
-        ' The colon is a literal character in this format, not a minutes separator. 125.4 seconds
-        ' shows as "1:25", and 65 seconds shows as "0:65".
-        lblTimeToProcessResult.Text = elapsed_time.TotalSeconds.ToString("0:00")
+        ' Minutes and seconds: 65 seconds shows as "1:05".
+        lblTimeToProcessResult.Text = Int(elapsed_time.TotalMinutes) & elapsed_time.ToString("\:ss")
 
         'Count all published files and display it
         lblFilesPublishedResult.Text = Directory.GetFiles(selectedPath, "*.*", SearchOption.AllDirectories).Count

@@ -19,6 +19,7 @@ Module Ui
     ''' <summary>Opens the main window afresh, as the program does after its splash.</summary>
     Function Start() As frmPubAssist
         Publishing_Assistant.My.MyProject.Forms.frmPubAssist = Nothing
+        Publishing_Assistant.My.MyProject.Forms.frmPublishing = Nothing
         Messages.Clear()
         Main.Show()
         Return Main

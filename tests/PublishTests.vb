@@ -1,0 +1,114 @@
+Public Class PublishTests
+    Private Shared Archives As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "DITA Tools Archives")
+
+    ''' <summary>Starts with one profile whose source holds two files and a subfolder's file.</summary>
+    Private Shared Function StartWithProfile(name As String, staging As String, prod As String) As frmPubAssist
+        Dim src = NewFolder("src")
+        File.WriteAllText(Path.Combine(src, "index.html"), "new")
+        File.WriteAllText(Path.Combine(src, "toc.html"), "new")
+        Directory.CreateDirectory(Path.Combine(src, "img"))
+        File.WriteAllText(Path.Combine(src, "img", "a.png"), "new")
+        Directory.CreateDirectory(Application.UserAppDataPath)
+        File.WriteAllText(ProfilesFile(), String.Join(vbCrLf, "--", name, src, staging, prod, ""))
+        ' The archive folder as a run before this one left it in the settings.
+        Publishing_Assistant.My.MySettings.Default.ZipArchiveLocation = Archives & "\"
+        Dim form = Start()
+        form.lstProfiles1.Items(0).Focused = True
+        form.lstProfiles1.Items(0).Selected = True
+        Return form
+    End Function
+
+    ''' <summary>Waits for the publishing dialog to finish, notes its results, then closes it.</summary>
+    Private Shared Results As String()
+    Private Shared Function CloseWhenDone(f As Form) As Boolean
+        Dim dialog = TryCast(f, frmPublishing)
+        If dialog Is Nothing OrElse dialog.lblTimeToProcessResult.Text = "" Then Return False
+        Results = {dialog.lblFilesToPublish.Text, dialog.lblFilesPublishedResult.Text, dialog.lblTimeToProcessResult.Text, dialog.btnCancel.Text}
+        dialog.btnCancel.PerformClick()
+        Return True
+    End Function
+
+    Private Shared Function Cancel(f As Form) As Boolean
+        If Not TypeOf f Is frmPublishing Then Return False
+        DirectCast(f, frmPublishing).btnCancel.PerformClick()
+        Return True
+    End Function
+
+    Private Shared Sub AssertPublished(form As frmPubAssist, target As String, name As String)
+        Assert.AreEqual({"3", "3", "0:00", "Close"}, Results)
+        Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "index.html")))
+        Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "img", "a.png")))
+        Assert.IsFalse(File.Exists(Path.Combine(target, "old.html")))
+        Assert.IsTrue(Directory.Exists(Path.Combine(target, "keep")))
+        Using zip = IO.Compression.ZipFile.OpenRead(Path.Combine(Archives, name & "_" & CurrentDateTime & ".zip"))
+            Assert.AreEqual({"old.html"}, zip.Entries.Select(Function(e) e.FullName).Where(Function(n) n.EndsWith(".html")))
+        End Using
+        Assert.AreEqual("", form.txtProfileName2.Text)
+        Assert.IsFalse(form.chkStaging.Checked OrElse form.chkProduction.Checked)
+    End Sub
+
+    Private Shared Function OldTarget() As String
+        Dim target = NewFolder("target")
+        File.WriteAllText(Path.Combine(target, "old.html"), "old")
+        Directory.CreateDirectory(Path.Combine(target, "keep"))
+        Return target
+    End Function
+
+    <Test>
+    Sub PublishToStagingArchivesCleansAndCopies()
+        Dim target = OldTarget()
+        Dim form = StartWithProfile("Stage" & Guid.NewGuid().ToString("N"), target, "/none")
+        form.chkStaging.Checked = True
+        Answer(AddressOf CloseWhenDone)
+        form.btnPublish.PerformClick()
+        AssertPublished(form, target, form.lstProfiles1.Items(0).Text)
+    End Sub
+
+    <Test>
+    Sub PublishToProductionArchivesCleansAndCopies()
+        Dim target = OldTarget()
+        Dim form = StartWithProfile("Prod" & Guid.NewGuid().ToString("N"), "/none", target)
+        form.chkProduction.Checked = True
+        Answer(AddressOf CloseWhenDone)
+        form.btnPublish.PerformClick()
+        AssertPublished(form, target, form.lstProfiles1.Items(0).Text)
+    End Sub
+
+    <Test>
+    Sub TimeToProcessShowsMinutesAndSeconds()
+        Dim form = StartWithProfile("Time" & Guid.NewGuid().ToString("N"), NewFolder("target"), "/none")
+        form.chkStaging.Checked = True
+        ' As if the three steps had taken 65 seconds.
+        Dim dialog = Publishing_Assistant.My.MyProject.Forms.frmPublishing
+        AddHandler dialog.BackgroundWorker1.DoWork, Sub() dialog.start_time = Date.Now.AddSeconds(-65)
+        Answer(AddressOf CloseWhenDone)
+        form.btnPublish.PerformClick()
+        Assert.AreEqual("1:05", Results(2))
+    End Sub
+
+    <Test>
+    Sub PublishAsksForAProfileThenATarget()
+        Dim form = Start()
+        form.chkStaging.Checked = True
+        Answer(Reply(DialogResult.OK))
+        form.btnPublish.PerformClick()
+        Application.DoEvents()
+        StringAssert.StartsWith("You must select a profile from the Profiles list.", Messages.Last())
+        form = StartWithProfile("None", "/a", "/b")
+        Answer(Reply(DialogResult.OK))
+        form.btnPublish.PerformClick()
+        Application.DoEvents()
+        Assert.AreEqual("You must select to publish to Staging or Production.", Messages.Last())
+    End Sub
+
+    <Test>
+    Sub MissingFolderGivesError76Message()
+        Dim form = StartWithProfile("Missing", "/no/such/folder", "/none")
+        form.chkStaging.Checked = True
+        ' The user answers the message, then cancels as it asks.
+        Answer(Reply(DialogResult.OK), AddressOf Cancel)
+        form.btnPublish.PerformClick()
+        Assert.AreEqual("One of the folders selected in the profile does not exist." & vbCrLf & "Please cancel the progress, verify all folders and try again.", Messages(0))
+        Assert.AreEqual("", form.txtProfileName2.Text)
+    End Sub
+End Class
