@@ -20,6 +20,7 @@ Module Ui
     Function Start() As frmPubAssist
         Publishing_Assistant.My.MyProject.Forms.frmPubAssist = Nothing
         Publishing_Assistant.My.MyProject.Forms.frmPublishing = Nothing
+        Publishing_Assistant.My.MyProject.Forms.Archives = Nothing
         Messages.Clear()
         Main.Show()
         Return Main
