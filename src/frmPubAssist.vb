@@ -254,7 +254,6 @@ Public Class frmPubAssist
                 sourcePath = lstProfiles1.FocusedItem.SubItems.Item(1).Text
                 SelectedStagingFolder = lstProfiles1.FocusedItem.SubItems.Item(2).Text
                 SelectedProdFolder = lstProfiles1.FocusedItem.SubItems.Item(3).Text
-                zipPath = My.Settings.ZipArchiveLocation & txtProfileName2.Text & "_" + CurrentDateTime + ".zip"
 
                 Dim source As New DirectoryInfo(sourcePath)
             End If

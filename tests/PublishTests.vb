@@ -10,8 +10,8 @@ Public Class PublishTests
         File.WriteAllText(Path.Combine(src, "img", "a.png"), "new")
         Directory.CreateDirectory(Application.UserAppDataPath)
         File.WriteAllText(ProfilesFile(), String.Join(vbCrLf, "--", name, src, staging, prod, ""))
-        ' The archive folder as a run before this one left it in the settings.
-        Publishing_Assistant.My.MySettings.Default.ZipArchiveLocation = Archives & "\"
+        ' As on a first run: the settings as installed.
+        Publishing_Assistant.My.MySettings.Default.ZipArchiveLocation = ""
         Dim form = Start()
         form.lstProfiles1.Items(0).Focused = True
         form.lstProfiles1.Items(0).Selected = True
