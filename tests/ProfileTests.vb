@@ -3,10 +3,6 @@ Public Class ProfileTests
         Return File.ReadAllText(ProfilesFile()).Replace(vbCrLf, vbLf)
     End Function
 
-    Private Shared Function Entry(name As String, src As String, staging As String, prod As String) As String
-        Return "--" & vbLf & name & vbLf & src & vbLf & staging & vbLf & prod & vbLf
-    End Function
-
     Private Shared Sub Fill(form As frmPubAssist, name As String, src As String, staging As String, prod As String)
         form.txtProfileName2.Text = name
         form.txtProfileSource2.Text = src
@@ -19,12 +15,6 @@ Public Class ProfileTests
         item.Focused = True
         item.Selected = True
     End Sub
-
-    Private Shared Function StartWith(ParamArray entries As String()) As frmPubAssist
-        Directory.CreateDirectory(Application.UserAppDataPath)
-        File.WriteAllText(ProfilesFile(), String.Concat(entries))
-        Return Start()
-    End Function
 
     <Test>
     Sub AddProfileAsksForEachEmptyFieldInTurn()

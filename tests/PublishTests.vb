@@ -8,11 +8,9 @@ Public Class PublishTests
         File.WriteAllText(Path.Combine(src, "toc.html"), "new")
         Directory.CreateDirectory(Path.Combine(src, "img"))
         File.WriteAllText(Path.Combine(src, "img", "a.png"), "new")
-        Directory.CreateDirectory(Application.UserAppDataPath)
-        File.WriteAllText(ProfilesFile(), String.Join(vbCrLf, "--", name, src, staging, prod, ""))
         ' As on a first run: the settings as installed.
         Publishing_Assistant.My.MySettings.Default.ZipArchiveLocation = ""
-        Dim form = Start()
+        Dim form = StartWith(Entry(name, src, staging, prod))
         form.lstProfiles1.Items(0).Focused = True
         form.lstProfiles1.Items(0).Selected = True
         Return form

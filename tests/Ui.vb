@@ -26,6 +26,18 @@ Module Ui
         Return Main
     End Function
 
+    ''' <summary>A profile as profiles.txt holds it.</summary>
+    Function Entry(name As String, src As String, staging As String, prod As String) As String
+        Return "--" & vbLf & name & vbLf & src & vbLf & staging & vbLf & prod & vbLf
+    End Function
+
+    ''' <summary>Opens the main window with these profiles saved.</summary>
+    Function StartWith(ParamArray entries As String()) As frmPubAssist
+        Directory.CreateDirectory(Application.UserAppDataPath)
+        File.WriteAllText(ProfilesFile(), String.Concat(entries))
+        Return Start()
+    End Function
+
     Function ProfilesFile() As String
         Return Path.Combine(Application.UserAppDataPath, "profiles.txt")
     End Function
