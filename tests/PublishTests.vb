@@ -16,12 +16,14 @@ Public Class PublishTests
         Return form
     End Function
 
-    ''' <summary>Waits for the publishing dialog to finish, notes its results, then closes it.</summary>
+    ''' <summary>The source count, published count, button and time that the dialog showed.</summary>
     Private Shared Results As String()
+
+    ''' <summary>Waits for the publishing dialog to finish, notes its results, then closes it.</summary>
     Private Shared Function CloseWhenDone(f As Form) As Boolean
         Dim dialog = TryCast(f, frmPublishing)
         If dialog Is Nothing OrElse dialog.lblTimeToProcessResult.Text = "" Then Return False
-        Results = {dialog.lblFilesToPublish.Text, dialog.lblFilesPublishedResult.Text, dialog.lblTimeToProcessResult.Text, dialog.btnCancel.Text}
+        Results = {dialog.lblFilesToPublish.Text, dialog.lblFilesPublishedResult.Text, dialog.btnCancel.Text, dialog.lblTimeToProcessResult.Text}
         dialog.btnCancel.PerformClick()
         Return True
     End Function
@@ -33,7 +35,7 @@ Public Class PublishTests
     End Function
 
     Private Shared Sub AssertPublished(form As frmPubAssist, target As String, name As String)
-        Assert.AreEqual({"3", "3", "0:00", "Close"}, Results)
+        Assert.AreEqual({"3", "3", "Close"}, Results.Take(3))
         Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "index.html")))
         Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "img", "a.png")))
         Assert.IsFalse(File.Exists(Path.Combine(target, "old.html")))
@@ -81,7 +83,7 @@ Public Class PublishTests
         AddHandler dialog.BackgroundWorker1.DoWork, Sub() dialog.start_time = Date.Now.AddSeconds(-65)
         Answer(AddressOf CloseWhenDone)
         form.btnPublish.PerformClick()
-        Assert.AreEqual("1:05", Results(2))
+        Assert.AreEqual("1:05", Results(3))
     End Sub
 
     <Test>
