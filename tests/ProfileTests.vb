@@ -114,7 +114,7 @@ Public Class ProfileTests
         Dim form = StartWith(Entry("Api", "/a", "/b", "/c"))
         Answer(Choose(backup))
         form.RestoreToolStripMenuItem.PerformClick()
-        Assert.AreEqual("Web|/w|/x|/y", String.Join("|", form.lstProfiles1.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text)))
+        Assert.AreEqual("Web|/w|/x|/y", Row(form.lstProfiles1.Items(0)))
         Assert.AreEqual(1, form.lstProfiles1.Items.Count)
         Assert.AreEqual(4, form.lstProfiles1.Columns.Count)
         Assert.AreEqual(Entry("Web", "/w", "/x", "/y"), Saved())

@@ -34,7 +34,19 @@ Public Class PublishTests
         Return True
     End Function
 
-    Private Shared Sub AssertPublished(form As frmPubAssist, target As String, name As String)
+    ''' <summary>
+    ''' Publishes a profile to its staging or production folder, which holds an old file and an
+    ''' empty subfolder, and checks the archive, the folder and the dialog's results.
+    ''' </summary>
+    Private Shared Sub PublishesTo(staging As Boolean)
+        Dim target = NewFolder("target")
+        File.WriteAllText(Path.Combine(target, "old.html"), "old")
+        Directory.CreateDirectory(Path.Combine(target, "keep"))
+        Dim name = If(staging, "Stage", "Prod") & Guid.NewGuid().ToString("N")
+        Dim form = StartWithProfile(name, If(staging, target, "/none"), If(staging, "/none", target))
+        If staging Then form.chkStaging.Checked = True Else form.chkProduction.Checked = True
+        Answer(AddressOf CloseWhenDone)
+        form.btnPublish.PerformClick()
         Assert.AreEqual({"3", "3", "Close"}, Results.Take(3))
         Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "index.html")))
         Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "img", "a.png")))
@@ -47,31 +59,14 @@ Public Class PublishTests
         Assert.IsFalse(form.chkStaging.Checked OrElse form.chkProduction.Checked)
     End Sub
 
-    Private Shared Function OldTarget() As String
-        Dim target = NewFolder("target")
-        File.WriteAllText(Path.Combine(target, "old.html"), "old")
-        Directory.CreateDirectory(Path.Combine(target, "keep"))
-        Return target
-    End Function
-
     <Test>
     Sub PublishToStagingArchivesCleansAndCopies()
-        Dim target = OldTarget()
-        Dim form = StartWithProfile("Stage" & Guid.NewGuid().ToString("N"), target, "/none")
-        form.chkStaging.Checked = True
-        Answer(AddressOf CloseWhenDone)
-        form.btnPublish.PerformClick()
-        AssertPublished(form, target, form.lstProfiles1.Items(0).Text)
+        PublishesTo(staging:=True)
     End Sub
 
     <Test>
     Sub PublishToProductionArchivesCleansAndCopies()
-        Dim target = OldTarget()
-        Dim form = StartWithProfile("Prod" & Guid.NewGuid().ToString("N"), "/none", target)
-        form.chkProduction.Checked = True
-        Answer(AddressOf CloseWhenDone)
-        form.btnPublish.PerformClick()
-        AssertPublished(form, target, form.lstProfiles1.Items(0).Text)
+        PublishesTo(staging:=False)
     End Sub
 
     <Test>

@@ -38,6 +38,11 @@ Module Ui
         Return Start()
     End Function
 
+    ''' <summary>A list row's columns, joined with "|".</summary>
+    Function Row(item As ListViewItem) As String
+        Return String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
+    End Function
+
     Function ProfilesFile() As String
         Return Path.Combine(Application.UserAppDataPath, "profiles.txt")
     End Function
