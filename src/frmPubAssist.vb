@@ -267,6 +267,7 @@ Public Class frmPubAssist
             Dim response As HttpWebResponse = request.GetResponse()
             Dim reader As New StreamReader(response.GetResponseStream())
             Dim onlineversion As String = reader.ReadToEnd()
+            response.Close()
 
             Dim thisversion As String = Application.ProductVersion
 
@@ -310,6 +311,7 @@ Public Class frmPubAssist
                 Dim response As HttpWebResponse = request.GetResponse()
                 Dim reader As New StreamReader(response.GetResponseStream())
                 Dim onlineversion As String = reader.ReadToEnd()
+                response.Close()
 
                 Dim thisversion As String = Application.ProductVersion
 

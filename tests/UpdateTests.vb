@@ -14,13 +14,13 @@ Public Class UpdateTests
         server.Start()
     End Sub
 
-    Private Shared Function CheckForUpdate(published As String) As String
-        Dim form = Start()
+    ''' <summary>Publishes a version, clicks "Check for Update" and waits for the check to end.</summary>
+    Private Shared Function CheckForUpdate(form As frmPubAssist, published As String) As String
         File.WriteAllText(Path.Combine(Folder, "version.txt"), published)
         form.ToolStripStatusLabel2.PerformClick()
         Assert.IsTrue(form.ToolStripProgressBar1.Visible)
         Dim deadline = Date.Now.AddSeconds(10)
-        Do While form.ToolStripStatusLabel2.Text.StartsWith("Checking") AndAlso Date.Now < deadline
+        Do While (form.Timer1.Enabled OrElse form.ToolStripStatusLabel2.Text.StartsWith("Checking")) AndAlso Date.Now < deadline
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
@@ -28,13 +28,11 @@ Public Class UpdateTests
     End Function
 
     <Test>
-    Sub SameVersionIsTheLatest()
-        Assert.AreEqual("You have the latest version!", CheckForUpdate(Main.ProductVersion & vbLf))
-    End Sub
-
-    <Test>
-    Sub OtherVersionDownloadsTheUpdate()
-        Assert.AreEqual("Downloading update!", CheckForUpdate("9.9.9.9"))
+    Sub ChecksForUpdateAgainAndAgainInOneSession()
+        Dim form = Start()
+        Assert.AreEqual("You have the latest version!", CheckForUpdate(form, Main.ProductVersion & vbLf))
+        Assert.AreEqual("Downloading update!", CheckForUpdate(form, "9.9.9.9"))
+        Assert.AreEqual("You have the latest version!", CheckForUpdate(form, Main.ProductVersion))
     End Sub
 
     <Test>
