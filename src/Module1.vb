@@ -15,7 +15,7 @@ Partial Module Module1
     Public time As DateTime = DateTime.Now()
     Public timeFormat As String = "yyyyMMdd-HHmm"
     ''' <summary>
-    ''' Reads the clock separately from time, so it can differ from localDate.
+    ''' Reads the clock separately from time, and again as each archive is named, so it can differ from localDate.
     ''' </summary>
     Public CurrentDateTime = Date.Now.ToString("yyyyMMdd-HHmm")
     Public localDate = time.ToString(timeFormat)

@@ -33,7 +33,8 @@ Public Class frmPublishing
         Dim myArchives As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\DITA Tools Archives\"
         ' Overwrites the saved setting with the Documents path every time the form loads.
         My.Settings.ZipArchiveLocation = myArchives
-        ' The archive's name, once its folder is known.
+        ' The archive's name, once its folder is known, stamped with the time it is made.
+        CurrentDateTime = Date.Now.ToString("yyyyMMdd-HHmm")
         zipPath = My.Settings.ZipArchiveLocation & frmPubAssist.txtProfileName2.Text & "_" + CurrentDateTime + ".zip"
 
         'initial form values

@@ -44,6 +44,11 @@ Public Class PublishTests
         Directory.CreateDirectory(Path.Combine(target, "keep"))
         Dim name = If(staging, "Stage", "Prod") & Guid.NewGuid().ToString("N")
         Dim form = StartWithProfile(name, If(staging, target, "/none"), If(staging, "/none", target))
+        ' As after a publish of this profile earlier in the session.
+        CurrentDateTime = "20000101-0000"
+        Directory.CreateDirectory(Archives)
+        File.WriteAllText(Path.Combine(Archives, name & "_20000101-0000.zip"), "")
+        Dim before = Date.Now.ToString("yyyyMMdd-HHmm")
         If staging Then form.chkStaging.Checked = True Else form.chkProduction.Checked = True
         Answer(AddressOf CloseWhenDone)
         form.btnPublish.PerformClick()
@@ -52,6 +57,7 @@ Public Class PublishTests
         Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "img", "a.png")))
         Assert.IsFalse(File.Exists(Path.Combine(target, "old.html")))
         Assert.IsTrue(Directory.Exists(Path.Combine(target, "keep")))
+        Assert.That(CurrentDateTime, [Is].InRange(before, Date.Now.ToString("yyyyMMdd-HHmm")))
         Using zip = IO.Compression.ZipFile.OpenRead(Path.Combine(Archives, name & "_" & CurrentDateTime & ".zip"))
             Assert.AreEqual({"old.html"}, zip.Entries.Select(Function(e) e.FullName).Where(Function(n) n.EndsWith(".html")))
         End Using
