@@ -245,7 +245,7 @@ ErrorHandler:
             Dim d As New SetLabelText_Delegate(AddressOf SetLabelText_ThreadSafe)
 
             ' Invoke is synchronous, so the worker waits until the UI thread has set the text.
-            Me.Invoke(d, New Object() {Label, [text]}) 'Delegate will be invokable by main thread
+            Label.Invoke(d, New Object() {Label, [text]}) 'Delegate will be invokable by main thread
 
         Else 'Enabled to access other thread as well
             Label.Text = [text] 'Set the text

@@ -28,9 +28,11 @@ Public Class PublishTests
         Return True
     End Function
 
+    ''' <summary>Cancels the dialog once its work has stopped.</summary>
     Private Shared Function Cancel(f As Form) As Boolean
-        If Not TypeOf f Is frmPublishing Then Return False
-        DirectCast(f, frmPublishing).btnCancel.PerformClick()
+        Dim dialog = TryCast(f, frmPublishing)
+        If dialog Is Nothing OrElse dialog.BackgroundWorker1.IsBusy Then Return False
+        dialog.btnCancel.PerformClick()
         Return True
     End Function
 
