@@ -1,5 +1,5 @@
 Public Class ArchivesTests
-    Private Shared Folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "DITA Tools Archives")
+    Private Shared Folder As String = ArchivesFolder()
 
     ''' <summary>Opens Tools > View Archives, does the given work in the dialog, then closes it.</summary>
     Private Shared Sub InArchives(work As Action(Of Archives))

@@ -10,12 +10,6 @@ Public Class ProfileTests
         form.txtProfilePubLoc2.Text = prod
     End Sub
 
-    Private Shared Sub SelectRow(form As frmPubAssist, index As Integer)
-        Dim item = form.lstProfiles1.Items(index)
-        item.Focused = True
-        item.Selected = True
-    End Sub
-
     <Test>
     Sub AddProfileAsksForEachEmptyFieldInTurn()
         Dim form = StartWith()

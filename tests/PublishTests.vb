@@ -1,6 +1,4 @@
 Public Class PublishTests
-    Private Shared Archives As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "DITA Tools Archives")
-
     ''' <summary>Starts with one profile whose source holds two files and a subfolder's file.</summary>
     Private Shared Function StartWithProfile(name As String, staging As String, prod As String) As frmPubAssist
         Dim src = NewFolder("src")
@@ -11,8 +9,7 @@ Public Class PublishTests
         ' As on a first run: the settings as installed.
         Publishing_Assistant.My.MySettings.Default.ZipArchiveLocation = ""
         Dim form = StartWith(Entry(name, src, staging, prod))
-        form.lstProfiles1.Items(0).Focused = True
-        form.lstProfiles1.Items(0).Selected = True
+        SelectRow(form, 0)
         Return form
     End Function
 
@@ -48,8 +45,8 @@ Public Class PublishTests
         Dim form = StartWithProfile(name, If(staging, target, "/none"), If(staging, "/none", target))
         ' As after a publish of this profile earlier in the session.
         CurrentDateTime = "20000101-0000"
-        Directory.CreateDirectory(Archives)
-        File.WriteAllText(Path.Combine(Archives, name & "_20000101-0000.zip"), "")
+        Directory.CreateDirectory(ArchivesFolder())
+        File.WriteAllText(Path.Combine(ArchivesFolder(), name & "_20000101-0000.zip"), "")
         Dim before = Date.Now.ToString("yyyyMMdd-HHmm")
         If staging Then form.chkStaging.Checked = True Else form.chkProduction.Checked = True
         Answer(AddressOf CloseWhenDone)
@@ -60,7 +57,7 @@ Public Class PublishTests
         Assert.IsFalse(File.Exists(Path.Combine(target, "old.html")))
         Assert.IsTrue(Directory.Exists(Path.Combine(target, "keep")))
         Assert.That(CurrentDateTime, [Is].InRange(before, Date.Now.ToString("yyyyMMdd-HHmm")))
-        Using zip = IO.Compression.ZipFile.OpenRead(Path.Combine(Archives, name & "_" & CurrentDateTime & ".zip"))
+        Using zip = IO.Compression.ZipFile.OpenRead(Path.Combine(ArchivesFolder(), name & "_" & CurrentDateTime & ".zip"))
             Assert.AreEqual({"old.html"}, zip.Entries.Select(Function(e) e.FullName).Where(Function(n) n.EndsWith(".html")))
         End Using
         Assert.AreEqual("", form.txtProfileName2.Text)

@@ -47,6 +47,18 @@ Module Ui
         Return Path.Combine(Application.UserAppDataPath, "profiles.txt")
     End Function
 
+    ''' <summary>Where the program keeps its archives: Documents, which under Mono is HOME.</summary>
+    Function ArchivesFolder() As String
+        Return Path.Combine(Environment.GetEnvironmentVariable("HOME"), "DITA Tools Archives")
+    End Function
+
+    ''' <summary>Focuses and selects a profile in the list, as a click does.</summary>
+    Sub SelectRow(form As frmPubAssist, index As Integer)
+        Dim item = form.lstProfiles1.Items(index)
+        item.Focused = True
+        item.Selected = True
+    End Sub
+
     ''' <summary>A new empty folder under the test HOME.</summary>
     Function NewFolder(name As String) As String
         Dim dir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "t", Guid.NewGuid().ToString("N").Substring(0, 6), name)
