@@ -15,8 +15,10 @@ Public Class Archives
             .Columns.Add("Date Modified", 120, HorizontalAlignment.Left)
         End With
 
+        ' Made here if no archive has been made yet, as the publishing dialog makes it.
+        Directory.CreateDirectory(myPath)
         Dim di As New IO.DirectoryInfo(myPath)
-        ' Only files directly in the folder are listed; a missing folder makes GetFiles throw.
+        ' Only files directly in the folder are listed.
         Dim aryFi As IO.FileInfo() = di.GetFiles()
         Dim fi As IO.FileInfo
         For Each fi In aryFi
@@ -25,7 +27,7 @@ Public Class Archives
             ' Size is rounded up to whole KB and is never below 1, so a 0-byte file shows 1 and a
             ' 2048-byte file shows 3.
             lvi.SubItems.Add(CStr((fi.Length \ 1024) + 1))
-            lvi.SubItems.Add(CStr(fi.CreationTime))
+            lvi.SubItems.Add(CStr(fi.LastWriteTime))
         Next
 
         Me.CenterToParent()
@@ -69,7 +71,7 @@ FileIO.SearchOption.SearchAllSubDirectories, "*.*")
             Dim lvi As ListViewItem
             lvi = lvArchives.Items.Add(fi.Name)
             lvi.SubItems.Add(CStr((fi.Length \ 1024) + 1))
-            lvi.SubItems.Add(CStr(fi.CreationTime))
+            lvi.SubItems.Add(CStr(fi.LastWriteTime))
         Next
 
     End Sub

@@ -34,6 +34,14 @@ Public Class ArchivesTests
     End Sub
 
     <Test>
+    Sub OpensBeforeAnyArchiveIsMade()
+        Directory.Delete(Folder, True)
+        Dim listed As String() = Nothing
+        InArchives(Sub(f) listed = Rows(f.lvArchives))
+        Assert.IsEmpty(listed)
+    End Sub
+
+    <Test>
     Sub SendAllToRecycleBinDeletesEveryArchive()
         Dim listed As String() = Nothing
         InArchives(Sub(f)
