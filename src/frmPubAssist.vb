@@ -263,11 +263,20 @@ Public Class frmPubAssist
 
     Sub CheckForUpdates()
         If ToolStripProgressBar1.Value = 100 Then
-            Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
-            Dim response As HttpWebResponse = request.GetResponse()
-            Dim reader As New StreamReader(response.GetResponseStream())
-            Dim onlineversion As String = reader.ReadToEnd()
-            response.Close()
+            ' Checked here at once, so the timer that the click started does not check again.
+            Timer1.Stop()
+            Dim onlineversion As String
+            Try
+                Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
+                Dim response As HttpWebResponse = request.GetResponse()
+                Dim reader As New StreamReader(response.GetResponseStream())
+                onlineversion = reader.ReadToEnd()
+                response.Close()
+            Catch ex As WebException
+                ToolStripStatusLabel2.Text = "Unable to check for update: " & ex.Message
+                Cursor = Cursors.Default
+                Exit Sub
+            End Try
 
             Dim thisversion As String = Application.ProductVersion
 
@@ -307,11 +316,17 @@ Public Class frmPubAssist
         If Me.ToolStripProgressBar1.Value = 100 Then
             Timer1.Stop()
             If ToolStripProgressBar1.Value = 100 Then
-                Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
-                Dim response As HttpWebResponse = request.GetResponse()
-                Dim reader As New StreamReader(response.GetResponseStream())
-                Dim onlineversion As String = reader.ReadToEnd()
-                response.Close()
+                Dim onlineversion As String
+                Try
+                    Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
+                    Dim response As HttpWebResponse = request.GetResponse()
+                    Dim reader As New StreamReader(response.GetResponseStream())
+                    onlineversion = reader.ReadToEnd()
+                    response.Close()
+                Catch ex As WebException
+                    ToolStripStatusLabel2.Text = "Unable to check for update: " & ex.Message
+                    Exit Sub
+                End Try
 
                 Dim thisversion As String = Application.ProductVersion
 
@@ -342,6 +357,7 @@ Public Class frmPubAssist
     Private Sub ViewProfilesToolStripMenuItem_Click(sender As Object, e As EventArgs)
         On Error GoTo L0
         Process.Start(Application.UserAppDataPath & "\profiles.txt")
+        Exit Sub
 
 L0:
         Dim vTitle As String = My.Application.Info.Title
@@ -358,7 +374,7 @@ L0:
     End Sub
 
     Private Sub ViewProfilesToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ViewProfilesToolStripMenuItem1.Click
-        Process.Start(Application.UserAppDataPath & "\profiles.txt")
+        ViewProfilesToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub BackupProfilesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackupProfilesToolStripMenuItem.Click
@@ -398,7 +414,6 @@ L0:
                 .Columns.Add("Production Location", 200, HorizontalAlignment.Left)
             End With
 
-            My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, Application.UserAppDataPath & "\profiles.txt", True)
             Dim tmpProfiles As New RichTextBox
 
             tmpProfiles.Text = IO.File.ReadAllText(OpenFileDialog1.FileName)
@@ -415,6 +430,8 @@ L0:
                 End If
                 itm += 1
             Next
+            ' Copied over the saved profiles only once the backup has been read.
+            My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, Application.UserAppDataPath & "\profiles.txt", True)
         End If
     End Sub
 

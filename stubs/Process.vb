@@ -5,7 +5,10 @@
 ' backslashes turned as MONO_IOMAP turns them; the program's calls stay as they are.
 Friend Class Process
     Public Shared Function Start(fileName As String) As System.Diagnostics.Process
-        Dim opener As New ProcessStartInfo("xdg-open", """" & fileName.Replace("\"c, IO.Path.DirectorySeparatorChar) & """")
+        Dim path = fileName.Replace("\"c, IO.Path.DirectorySeparatorChar)
+        ' As on Windows, a path that is not there is refused with "file not found".
+        If Not IO.File.Exists(path) AndAlso Not IO.Directory.Exists(path) Then Throw New ComponentModel.Win32Exception(2)
+        Dim opener As New ProcessStartInfo("xdg-open", """" & path & """")
         opener.UseShellExecute = False
         Return System.Diagnostics.Process.Start(opener)
     End Function

@@ -115,8 +115,13 @@ Public Class ProfileTests
     End Sub
 
     <Test>
-    Sub ViewHandsTheFileToTheSystemOpener()
+    Sub ViewHandsTheFileToTheSystemOpenerOrSaysThereIsNone()
         Dim form = StartWith(Entry("Api", "/a", "/b", "/c"))
         Assert.DoesNotThrow(Sub() form.ViewProfilesToolStripMenuItem1.PerformClick())
+        File.Delete(ProfilesFile())
+        Answer(Reply(DialogResult.OK))
+        form.ViewProfilesToolStripMenuItem1.PerformClick()
+        Application.DoEvents()
+        Assert.AreEqual({"There is currently no profile text file to read from."}, Messages)
     End Sub
 End Class

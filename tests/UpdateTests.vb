@@ -36,6 +36,23 @@ Public Class UpdateTests
     End Sub
 
     <Test>
+    Sub UnreachableServerIsReportedAndCheckedAgainLater()
+        Dim form = Start()
+        Dim closed As New TcpListener(Net.IPAddress.Loopback, 0)
+        closed.Start()
+        closed.Stop()
+        Dim online = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(closed.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            StringAssert.StartsWith("Unable to check for update", CheckForUpdate(form, "9.9.9.9"))
+            StringAssert.StartsWith("Unable to check for update", CheckForUpdate(form, "9.9.9.9"))
+        Finally
+            Net.WebRequest.DefaultWebProxy = online
+        End Try
+        Assert.AreEqual("You have the latest version!", CheckForUpdate(form, Main.ProductVersion))
+    End Sub
+
+    <Test>
     Sub ReleaseNotesOpensItsDialog()
         Dim form = Start()
         Dim opened As Form = Nothing
