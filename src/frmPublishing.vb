@@ -44,8 +44,8 @@ Public Class frmPublishing
 
         PublishedFileCount = 0
         ' Counts every file under sourcePath, including subfolders, before anything is
-        ' published. Directory.GetFiles throws if the folder does not exist.
-        lblFilesToPublish.Text = Directory.GetFiles(sourcePath, "*.*", SearchOption.AllDirectories).Count
+        ' published. A missing folder counts 0 and is left to the worker, which reports it.
+        lblFilesToPublish.Text = If(Directory.Exists(sourcePath), Directory.GetFiles(sourcePath, "*.*", SearchOption.AllDirectories).Count, 0)
 
         'Start the publishing process
         BackgroundWorker1.RunWorkerAsync()
@@ -62,6 +62,8 @@ Public Class frmPublishing
         ' ProgressChanged reacts only to exactly 10, 40, 70 and 100. Any other value only moves
         ' the progress bar.
         BackgroundWorker1.ReportProgress(10)
+        ' A missing source is reported as error 76 before the output is archived or cleaned.
+        If Not d.Exists Then Err.Raise(76)
 
 
         'Create the archive folder if it does not exist
@@ -71,9 +73,9 @@ Public Class frmPublishing
 
         'Archive the folder if it contains files
         Dim diPubOutput As New IO.DirectoryInfo(selectedPath)
-        ' Checks only files directly in the output folder. A folder that holds only subfolders
-        ' counts as empty and is not archived.
-        If diPubOutput.EnumerateFiles.Any Then
+        ' Checks only files directly in the output folder. A folder that holds only subfolders,
+        ' or a missing one, counts as empty and is not archived; a missing one is created below.
+        If diPubOutput.Exists AndAlso diPubOutput.EnumerateFiles.Any Then
             'Do work here
             SetLabelText_ThreadSafe(lblArchivingExistingContent, "1. Archiving existing published content...")
 
@@ -98,6 +100,9 @@ Public Class frmPublishing
             SetLabelText_ThreadSafe(lblArchivingExistingContent, "1. No files in ouput folder: no archive made.")
         End If
 
+        ' Cancel stops the work here, before the output folder is cleaned, or before the next copy.
+        If BackgroundWorker1.CancellationPending Then e.Cancel = True : Exit Sub
+
         'Set progress display
         If CleanOutputSelected Then
             SetLabelText_ThreadSafe(lblProgress, "Finished archiving... cleaning output folder...")
@@ -106,7 +111,7 @@ Public Class frmPublishing
         End If
 
         'Show greenflag next to archiving action and set progress bar
-        picArchiving.Image = My.Resources.Check_mark_32_grn
+        If picArchiving.InvokeRequired Then picArchiving.Invoke(New MethodInvoker(AddressOf ShowArchivingDone)) Else ShowArchivingDone()
         BackgroundWorker1.ReportProgress(40)
 
 
@@ -143,6 +148,7 @@ L0:
         ' Walks only the top-level entries of sourcePath. Files are overwritten, and subfolders
         ' are copied whole and merged into any existing destination folders.
         For Each fileSysInfo As System.IO.FileSystemInfo In fileSysInfos
+            If BackgroundWorker1.CancellationPending Then e.Cancel = True : Exit Sub
 
             Dim destPath As String = Path.Combine(selectedPath, fileSysInfo.Name)
 
@@ -252,6 +258,11 @@ ErrorHandler:
 
         End If
 
+    End Sub
+
+    ''' <summary>Invoked on the UI thread, which owns the picture box, as in SetLabelText_ThreadSafe.</summary>
+    Private Sub ShowArchivingDone()
+        picArchiving.Image = My.Resources.Check_mark_32_grn
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

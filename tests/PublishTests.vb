@@ -8,6 +8,7 @@ Public Class PublishTests
         File.WriteAllText(Path.Combine(src, "img", "a.png"), "new")
         ' As on a first run: the settings as installed.
         Publishing_Assistant.My.MySettings.Default.ZipArchiveLocation = ""
+        Results = Nothing
         Dim form = StartWith(Entry(name, src, staging, prod))
         SelectRow(form, 0)
         Return form
@@ -102,13 +103,54 @@ Public Class PublishTests
     End Sub
 
     <Test>
-    Sub MissingFolderGivesError76Message()
-        Dim form = StartWithProfile("Missing", "/no/such/folder", "/none")
+    Sub PublishCreatesAMissingTargetFolder()
+        Dim target = Path.Combine(NewFolder("new"), "target")
+        Dim form = StartWithProfile("New" & Guid.NewGuid().ToString("N"), target, "/none")
+        form.chkStaging.Checked = True
+        Answer(AddressOf CloseWhenDone)
+        form.btnPublish.PerformClick()
+        Assert.AreEqual({"3", "3", "Close"}, Results.Take(3))
+        Assert.AreEqual("new", File.ReadAllText(Path.Combine(target, "img", "a.png")))
+    End Sub
+
+    <Test>
+    Sub MissingSourceGivesError76MessageAndLeavesTheTarget()
+        Dim target = NewFolder("target")
+        File.WriteAllText(Path.Combine(target, "old.html"), "old")
+        Dim form = StartWith(Entry("Missing", "/no/such/folder", target, "/none"))
+        SelectRow(form, 0)
         form.chkStaging.Checked = True
         ' The user answers the message, then cancels as it asks.
         Answer(Reply(DialogResult.OK), AddressOf Cancel)
         form.btnPublish.PerformClick()
-        Assert.AreEqual("One of the folders selected in the profile does not exist." & vbCrLf & "Please cancel the progress, verify all folders and try again.", Messages(0))
+        Assert.AreEqual({"One of the folders selected in the profile does not exist." & vbCrLf & "Please cancel the progress, verify all folders and try again."}, Messages)
+        Assert.AreEqual({"old.html"}, Directory.GetFileSystemEntries(target).Select(AddressOf Path.GetFileName))
         Assert.AreEqual("", form.txtProfileName2.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Cancels as the dialog starts the archive, then as it starts the copy: the work stops
+    ''' before the clean, leaving the target's old file, then before the copy, leaving the
+    ''' cleaned target empty.
+    ''' </summary>
+    <Test>
+    Sub CancelStopsTheWork()
+        For Each stage In {"1. Archiving existing published", "Publishing new content"}
+            Dim target = NewFolder("target")
+            File.WriteAllText(Path.Combine(target, "old.html"), "old")
+            Dim form = StartWithProfile("Cancel" & Guid.NewGuid().ToString("N"), target, "/none")
+            form.chkStaging.Checked = True
+            Dim dialog = Publishing_Assistant.My.MyProject.Forms.frmPublishing
+            Dim cancelAt As EventHandler = Sub(label, e) If label.Text.StartsWith(stage) Then dialog.btnCancel.PerformClick()
+            AddHandler dialog.lblArchivingExistingContent.TextChanged, cancelAt
+            AddHandler dialog.lblProgress.TextChanged, cancelAt
+            form.btnPublish.PerformClick()
+            Dim deadline = Date.Now.AddSeconds(10)
+            Do While dialog.BackgroundWorker1.IsBusy AndAlso Date.Now < deadline
+                Application.DoEvents()
+            Loop
+            Assert.IsFalse(dialog.BackgroundWorker1.IsBusy, stage)
+            Assert.AreEqual(If(stage.StartsWith("1."), {"old.html"}, {}), Directory.GetFileSystemEntries(target).Select(AddressOf Path.GetFileName), stage)
+        Next
     End Sub
 End Class

@@ -68,7 +68,7 @@ Module Ui
 
     ''' <summary>
     ''' Hands each modal form that opens to the steps in turn; a step returns True once it has
-    ''' answered the form. After 20 seconds the open dialogs are cancelled and the test fails.
+    ''' answered the form. After 20 seconds every dialog still open is cancelled and the test fails.
     ''' </summary>
     Sub Answer(ParamArray steps As Func(Of Form, Boolean)())
         Dim t As New Timer With {.Interval = 50}
@@ -78,9 +78,12 @@ Module Ui
             Sub()
                 Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                 If Date.Now > deadline Then
-                    t.Stop()
-                    If top IsNot Nothing Then top.BeginInvoke(Sub() top.DialogResult = DialogResult.Cancel)
-                    Messages.Add("Timed out at step " & stepIndex)
+                    If top IsNot Nothing Then
+                        top.BeginInvoke(Sub() top.DialogResult = DialogResult.Cancel)
+                    Else
+                        t.Stop()
+                        Messages.Add("Timed out at step " & stepIndex)
+                    End If
                 ElseIf top IsNot Nothing AndAlso steps(stepIndex)(top) Then
                     stepIndex += 1
                     If stepIndex = steps.Length Then t.Stop()
