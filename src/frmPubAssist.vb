@@ -261,22 +261,30 @@ Public Class frmPubAssist
 
     End Sub
 
+    ''' <summary>
+    ''' The published version file's text; Nothing when the server can't be reached, with the
+    ''' reason shown in the status bar.
+    ''' </summary>
+    Function ReadOnlineVersion() As String
+        Try
+            Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
+            Dim response As HttpWebResponse = request.GetResponse()
+            Dim reader As New StreamReader(response.GetResponseStream())
+            Dim onlineversion As String = reader.ReadToEnd()
+            response.Close()
+            Return onlineversion
+        Catch ex As WebException
+            ToolStripStatusLabel2.Text = "Unable to check for update: " & ex.Message
+            Return Nothing
+        End Try
+    End Function
+
     Sub CheckForUpdates()
         If ToolStripProgressBar1.Value = 100 Then
             ' Checked here at once, so the timer that the click started does not check again.
             Timer1.Stop()
-            Dim onlineversion As String
-            Try
-                Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
-                Dim response As HttpWebResponse = request.GetResponse()
-                Dim reader As New StreamReader(response.GetResponseStream())
-                onlineversion = reader.ReadToEnd()
-                response.Close()
-            Catch ex As WebException
-                ToolStripStatusLabel2.Text = "Unable to check for update: " & ex.Message
-                Cursor = Cursors.Default
-                Exit Sub
-            End Try
+            Dim onlineversion As String = ReadOnlineVersion()
+            If onlineversion Is Nothing Then Cursor = Cursors.Default : Exit Sub
 
             Dim thisversion As String = Application.ProductVersion
 
@@ -316,17 +324,8 @@ Public Class frmPubAssist
         If Me.ToolStripProgressBar1.Value = 100 Then
             Timer1.Stop()
             If ToolStripProgressBar1.Value = 100 Then
-                Dim onlineversion As String
-                Try
-                    Dim request As HttpWebRequest = WebRequest.Create("http://docs.example/Help/InfoDev_Tools/PubAssist/version.txt")
-                    Dim response As HttpWebResponse = request.GetResponse()
-                    Dim reader As New StreamReader(response.GetResponseStream())
-                    onlineversion = reader.ReadToEnd()
-                    response.Close()
-                Catch ex As WebException
-                    ToolStripStatusLabel2.Text = "Unable to check for update: " & ex.Message
-                    Exit Sub
-                End Try
+                Dim onlineversion As String = ReadOnlineVersion()
+                If onlineversion Is Nothing Then Exit Sub
 
                 Dim thisversion As String = Application.ProductVersion
 
