@@ -125,17 +125,17 @@ Public Class frmPubAssist
         If My.Computer.FileSystem.FileExists(Application.UserAppDataPath & "\profiles.txt") = True Then
             tmpProfiles.Text = IO.File.ReadAllText(Application.UserAppDataPath & "\profiles.txt")
 
-            Dim itm As New Integer
+            Dim lineIndex As Integer
             For Each Line As String In tmpProfiles.Lines
                 If Line = "--" Then
                     Dim listitm As New ListViewItem
-                    listitm.Text = tmpProfiles.Lines(itm + 1)
-                    listitm.SubItems.Add(tmpProfiles.Lines(itm + 2))
-                    listitm.SubItems.Add(tmpProfiles.Lines(itm + 3))
-                    listitm.SubItems.Add(tmpProfiles.Lines(itm + 4))
+                    listitm.Text = tmpProfiles.Lines(lineIndex + 1)
+                    listitm.SubItems.Add(tmpProfiles.Lines(lineIndex + 2))
+                    listitm.SubItems.Add(tmpProfiles.Lines(lineIndex + 3))
+                    listitm.SubItems.Add(tmpProfiles.Lines(lineIndex + 4))
                     lstProfiles1.Items.Add(listitm)
                 End If
-                itm += 1
+                lineIndex += 1
             Next
         End If
 
@@ -354,11 +354,11 @@ Public Class frmPubAssist
     End Sub
 
     Private Sub ViewProfilesToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Process.Start(Application.UserAppDataPath & "\profiles.txt")
         Exit Sub
 
-L0:
+ErrorHandler:
         Dim vTitle As String = My.Application.Info.Title
         Dim vMessage As String = "There is currently no profile text file to read from."
 
@@ -417,17 +417,17 @@ L0:
 
             tmpProfiles.Text = IO.File.ReadAllText(OpenFileDialog1.FileName)
 
-            Dim itm As New Integer
+            Dim lineIndex As Integer
             For Each Line As String In tmpProfiles.Lines
                 If Line = "--" Then
                     Dim listitm As New ListViewItem
-                    listitm.Text = tmpProfiles.Lines(itm + 1)
-                    listitm.SubItems.Add(tmpProfiles.Lines(itm + 2))
-                    listitm.SubItems.Add(tmpProfiles.Lines(itm + 3))
-                    listitm.SubItems.Add(tmpProfiles.Lines(itm + 4))
+                    listitm.Text = tmpProfiles.Lines(lineIndex + 1)
+                    listitm.SubItems.Add(tmpProfiles.Lines(lineIndex + 2))
+                    listitm.SubItems.Add(tmpProfiles.Lines(lineIndex + 3))
+                    listitm.SubItems.Add(tmpProfiles.Lines(lineIndex + 4))
                     lstProfiles1.Items.Add(listitm)
                 End If
-                itm += 1
+                lineIndex += 1
             Next
             ' Copied over the saved profiles only once the backup has been read.
             My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileName, Application.UserAppDataPath & "\profiles.txt", True)

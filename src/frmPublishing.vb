@@ -132,7 +132,7 @@ Public Class frmPublishing
         End If
 
 ' Target of the retry from the error 57 branch below.
-L0:
+PublishContent:
         'Publish files content, including all sub directories
 
         'Get starte progress label updated
@@ -187,9 +187,9 @@ ErrorHandler:
                     answer = MsgBox(msg, style, "Zip Archive - Location not found")
                     If answer = vbYes Then
                         DeleteFilesFromFolder(selectedPath)
-                        ' After Yes, the output folder is emptied and the run restarts at L0,
+                        ' After Yes, the output folder is emptied and the run restarts at PublishContent,
                         ' skipping the archive and clean steps.
-                        GoTo L0
+                        GoTo PublishContent
                     ElseIf answer = vbNo Then
                     End If
                 End If
