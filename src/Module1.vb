@@ -17,7 +17,7 @@ Partial Module Module1
     ''' <summary>
     ''' Reads the clock separately from time, and again as each archive is named, so it can differ from localDate.
     ''' </summary>
-    Public CurrentDateTime = Date.Now.ToString("yyyyMMdd-HHmm")
+    Public CurrentDateTime = Date.Now.ToString(timeFormat)
     Public localDate = time.ToString(timeFormat)
 
 End Module

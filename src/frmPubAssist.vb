@@ -29,8 +29,6 @@ Public Class frmPubAssist
         End If
 
         Dim profile As New ListViewItem
-        Dim tmpFile As String = ""
-
         profile.Text = txtProfileName2.Text
         profile.SubItems.Add(txtProfileSource2.Text)
         profile.SubItems.Add(txtProfileStagingLoc2.Text)
@@ -51,14 +49,12 @@ Public Class frmPubAssist
 
 
     Private Sub btnProfileUpdate1_Click(sender As Object, e As EventArgs) Handles btnProfileUpdate1.Click
-        Dim UpdatedProfile As New ListViewItem
         If lstProfiles1.FocusedItem Is Nothing Then Exit Sub
         lstProfiles1.FocusedItem.Text = txtProfileName2.Text
         lstProfiles1.FocusedItem.SubItems.Item(1).Text = txtProfileSource2.Text
         lstProfiles1.FocusedItem.SubItems.Item(2).Text = txtProfileStagingLoc2.Text
         lstProfiles1.FocusedItem.SubItems.Item(3).Text = txtProfilePubLoc2.Text
 
-        Dim tmpFile As String = ""
         Dim tmpProfiles As New RichTextBox
         For Each itm In lstProfiles1.Items
             tmpProfiles.AppendText("--" & vbCrLf & itm.Text & vbCrLf & itm.subitems(1).text & vbCrLf & itm.subitems(2).text & vbCrLf & itm.subitems(3).text & vbCrLf)

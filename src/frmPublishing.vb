@@ -34,7 +34,7 @@ Public Class frmPublishing
         ' Overwrites the saved setting with the Documents path every time the form loads.
         My.Settings.ZipArchiveLocation = myArchives
         ' The archive's name, once its folder is known, stamped with the time it is made.
-        CurrentDateTime = Date.Now.ToString("yyyyMMdd-HHmm")
+        CurrentDateTime = Date.Now.ToString(timeFormat)
         zipPath = My.Settings.ZipArchiveLocation & frmPubAssist.txtProfileName2.Text & "_" + CurrentDateTime + ".zip"
 
         'initial form values
