@@ -111,7 +111,6 @@ Public Class frmPublishing
         End If
 
         'Show greenflag next to archiving action and set progress bar
-        If picArchiving.InvokeRequired Then picArchiving.Invoke(New MethodInvoker(AddressOf ShowArchivingDone)) Else ShowArchivingDone()
         BackgroundWorker1.ReportProgress(40)
 
 
@@ -258,11 +257,6 @@ ErrorHandler:
 
         End If
 
-    End Sub
-
-    ''' <summary>Invoked on the UI thread, which owns the picture box, as in SetLabelText_ThreadSafe.</summary>
-    Private Sub ShowArchivingDone()
-        picArchiving.Image = My.Resources.Check_mark_32_grn
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
